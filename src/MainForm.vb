@@ -219,4 +219,105 @@ Partial Public Class MainForm
         MyBase.Dispose(disposing)
     End Sub
 
+    #Region "Start and Settings"
+
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        SizeLines()
+        For nDevice As Integer = 0 To VaxSIPUserAgentOCX.GetAudioInDevTotal() - 1
+            ComboAudioIn.Items.Add(VaxSIPUserAgentOCX.GetAudioInDevName(nDevice))
+        Next
+        For nDevice As Integer = 0 To VaxSIPUserAgentOCX.GetAudioOutDevTotal() - 1
+            ComboAudioOut.Items.Add(VaxSIPUserAgentOCX.GetAudioOutDevName(nDevice))
+        Next
+        ComboMyChatStatus.Items.AddRange(New Object() {"Online", "Away", "Busy", "Offline"})
+        startupTimer.Start()
+    End Sub
+
+    Private Sub startupTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startupTimer.Tick
+        startupTimer.Stop()
+        If File.Exists(IniFileName()) Then Button2_Click(Button2, e)
+    End Sub
+
+    ''' <summary>
+    ''' Sizes the per-line arrays to the number of lines in EditTotalLine and lists the lines.
+    ''' </summary>
+    Private Sub SizeLines()
+        m_nTotalLine = Val(EditTotalLine.Text)
+        ReDim m_arrayMuteLineSPK(m_nTotalLine - 1)
+        ReDim m_arrayMuteLineMIC(m_nTotalLine - 1)
+        ReDim m_arrayAllowListenConf(m_nTotalLine - 1)
+        ReDim m_arrayAllowSpeakConf(m_nTotalLine - 1)
+        ReDim m_arrayListenLeftSpk(m_nTotalLine - 1)
+        ReDim m_arrayListenRightSpk(m_nTotalLine - 1)
+        ListLines.Items.Clear()
+        ComboConsultLineA.Items.Clear()
+        ComboConsultLineB.Items.Clear()
+        For nLine As Integer = 0 To m_nTotalLine - 1
+            ListLines.Items.Add(LineName(nLine))
+            ComboConsultLineA.Items.Add(LineName(nLine))
+            ComboConsultLineB.Items.Add(LineName(nLine))
+        Next
+    End Sub
+
+    Private Function LineName(ByVal nLine As Integer) As String
+        Return "Line-" & (nLine + 1)
+    End Function
+
+    Private Sub AddToStatusLog(ByVal sText As String)
+        ListStatusLog.Items.Add(sText)
+        ListStatusLog.TopIndex = ListStatusLog.Items.Count - 1
+    End Sub
+
+    Private Sub BtnClearLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClearLog.Click
+        ListStatusLog.Items.Clear()
+    End Sub
+
+    Private Function IniFileName() As String
+        Return Path.Combine(Application.StartupPath, "TestPhone.ini")
+    End Function
+
+    ''' <summary>
+    ''' The controls whose values the INI file keeps, each under its own name: the Code# and the
+    ''' account settings of Frame1.
+    ''' </summary>
+    Private Function IniControls() As Control()
+        Return New Control() {TextBox1, EditAccountDisplayName, EditAccountUserName, EditAccountAuthLogin, EditAccountAuthPassword, EditAccountDomain, EditAccountSIPProxy, EditTotalLine, CheckRegisterToProxy, CheckCaptureSoundDevice}
+    End Function
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Using oWriter As New StreamWriter(IniFileName())
+            For Each oControl As Control In IniControls()
+                If TypeOf oControl Is CheckBox Then
+                    oWriter.WriteLine(oControl.Name & "=" & CType(oControl, CheckBox).Checked)
+                Else
+                    oWriter.WriteLine(oControl.Name & "=" & oControl.Text)
+                End If
+            Next
+        End Using
+        AddToStatusLog("Settings saved to " & IniFileName())
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Not File.Exists(IniFileName()) Then
+            AddToStatusLog("No settings file " & IniFileName())
+            Exit Sub
+        End If
+        Dim oValues As New Dictionary(Of String, String)
+        For Each sLine As String In File.ReadAllLines(IniFileName())
+            Dim nEqual As Integer = sLine.IndexOf("="c)
+            If nEqual > 0 Then oValues(sLine.Substring(0, nEqual)) = sLine.Substring(nEqual + 1)
+        Next
+        For Each oControl As Control In IniControls()
+            If Not oValues.ContainsKey(oControl.Name) Then Continue For
+            If TypeOf oControl Is CheckBox Then
+                CType(oControl, CheckBox).Checked = CBool(oValues(oControl.Name))
+            Else
+                oControl.Text = oValues(oControl.Name)
+            End If
+        Next
+        AddToStatusLog("Settings loaded from " & IniFileName())
+    End Sub
+
+    #End Region
+
 End Class
