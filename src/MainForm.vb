@@ -161,6 +161,11 @@ Partial Public Class MainForm
     ''' Or SND_LOOP. The call returns False when the sound could not be played.
     ''' </summary>
     Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Integer, ByVal dwFlags As Integer) As Boolean
+    ''' <summary>
+    ''' Stops the sound that plays. The name goes as a null pointer: Mono cannot pass Nothing
+    ''' for the String above.
+    ''' </summary>
+    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As IntPtr, ByVal hModule As Integer, ByVal dwFlags As Integer) As Boolean
 
     ''' <summary>
     ''' &amp;H20000 is 131072. It is the only flag wider than a Short, so the Or of all four flags
@@ -177,6 +182,7 @@ Partial Public Class MainForm
     ''' Without this flag, a missing file plays the system default sound instead of nothing.
     ''' </summary>
     Const SND_NODEFAULT As Short = 2     '  silence not default, if sound not found
+    Const LISTEN_PORT As Integer = 5060  '  the SIP port the control listens on
 
     #End Region
 
@@ -257,6 +263,7 @@ Partial Public Class MainForm
             ComboConsultLineA.Items.Add(LineName(nLine))
             ComboConsultLineB.Items.Add(LineName(nLine))
         Next
+        If m_nTotalLine > 0 Then ListLines.SelectedIndex = 0
     End Sub
 
     Private Function LineName(ByVal nLine As Integer) As String
@@ -273,7 +280,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Function IniFileName() As String
-        Return Path.Combine(Application.StartupPath, "TestPhone.ini")
+        Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TestPhone.ini")
     End Function
 
     ''' <summary>
@@ -316,6 +323,231 @@ Partial Public Class MainForm
             End If
         Next
         AddToStatusLog("Settings loaded from " & IniFileName())
+    End Sub
+
+    #End Region
+
+    #Region "Account and Calls"
+
+    Private Sub BtnOnline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOnline.Click
+        If BtnOnline.Text = "Online" Then
+            GoOffline()
+            Exit Sub
+        End If
+        If TextBox1.Text = "" Then
+            AddToStatusLog("Enter your Code# first")
+            Exit Sub
+        End If
+        EditAccountUserName.Text = TextBox1.Text
+        EditAccountAuthLogin.Text = TextBox1.Text
+        If Not VaxSIPUserAgentOCX.Initialize(VaxSIPUserAgentOCX.GetMyIP(), LISTEN_PORT, EditAccountUserName.Text, EditAccountAuthLogin.Text, EditAccountAuthPassword.Text, EditAccountDisplayName.Text, EditAccountDomain.Text, EditAccountSIPProxy.Text, CheckCaptureSoundDevice.Checked) Then
+            AddToStatusLog("Cannot go online, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+            Exit Sub
+        End If
+        SizeLines()
+        VaxSIPUserAgentOCX.OpenLines(m_nTotalLine)
+        CheckOtherSettings_CheckedChanged(sender, e)
+        If CheckRegisterToProxy.Checked Then
+            VaxSIPUserAgentOCX.RegisterToProxy(3600)
+        Else
+            ShowOnline()
+        End If
+    End Sub
+
+    Private Sub ShowOnline()
+        BtnOnline.Text = "Online"
+        BtnDial.Visible = True
+        BtnHangUp.Visible = True
+        AddToStatusLog("Online")
+    End Sub
+
+    Private Sub GoOffline()
+        VaxSIPUserAgentOCX.UnRegisterToProxy()
+        VaxSIPUserAgentOCX.UnInitialize()
+        BtnOnline.Text = "Offline"
+        BtnDial.Visible = False
+        BtnHangUp.Visible = False
+        StopCountdown()
+        ListIncomingCall.Items.Clear()
+        ListIncomingCallIds.Items.Clear()
+        PlaySound(IntPtr.Zero, 0, 0)
+        m_bPlayDialTone = False
+        AddToStatusLog("Offline")
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnTryingToRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnTryingToRegister
+        AddToStatusLog("Registering to " & EditAccountSIPProxy.Text)
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnSuccessToRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnSuccessToRegister
+        AddToStatusLog("Registered to " & EditAccountSIPProxy.Text)
+        ShowOnline()
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnFailToRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnFailToRegister
+        AddToStatusLog("Cannot register to " & EditAccountSIPProxy.Text & ", error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        VaxSIPUserAgentOCX.UnInitialize()
+    End Sub
+
+    ''' <summary>
+    ''' Frame5's settings, sent to the control when one changes and when going online.
+    ''' </summary>
+    Private Sub CheckOtherSettings_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDisturb.CheckedChanged
+        VaxSIPUserAgentOCX.SetDoNotDisturb(CheckDisturb.Checked)
+    End Sub
+
+    Private Sub CheckForwardCall_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForwardCall.CheckedChanged, EditForwardCallPhoneNo.TextChanged
+        VaxSIPUserAgentOCX.SetForwardCall(CheckForwardCall.Checked, ToSIPUri(EditForwardCallPhoneNo.Text))
+    End Sub
+
+    Private Function ToSIPUri(ByVal sPhoneNo As String) As String
+        Return "sip:" & sPhoneNo & "@" & EditAccountDomain.Text
+    End Function
+
+    ''' <summary>
+    ''' The selected line when it is free, else the first free line, else -1.
+    ''' </summary>
+    Private Function FreeLine() As Integer
+        If ListLines.SelectedIndex >= 0 AndAlso Not VaxSIPUserAgentOCX.IsLineBusy(ListLines.SelectedIndex) Then Return ListLines.SelectedIndex
+        For nLine As Integer = 0 To m_nTotalLine - 1
+            If Not VaxSIPUserAgentOCX.IsLineBusy(nLine) Then Return nLine
+        Next
+        AddToStatusLog("All lines are busy")
+        Return -1
+    End Function
+
+    Private Sub BtnDial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDial.Click
+        If Not EditPhoneNo.Text Like "##########" Then
+            AddToStatusLog("Enter a 10 digit number to call")
+            Exit Sub
+        End If
+        If Val(Label21.Text) <= 0 Then
+            AddToStatusLog("No test calls remaining")
+            Exit Sub
+        End If
+        Dim nLine As Integer = FreeLine()
+        If nLine = -1 Then Exit Sub
+        If Not VaxSIPUserAgentOCX.Connect(nLine, ToSIPUri(EditPhoneNo.Text)) Then
+            AddToStatusLog(LineName(nLine) & ": cannot dial, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+            Exit Sub
+        End If
+        Label21.Text = Val(Label21.Text) - 1
+        ListLines.SelectedIndex = nLine
+        AddToStatusLog(LineName(nLine) & ": dialling " & EditPhoneNo.Text)
+        If CheckPlayDialTone.Checked Then m_bPlayDialTone = PlayTone("dialtone.wav")
+    End Sub
+
+    Private Function PlayTone(ByVal sFileName As String) As Boolean
+        Return PlaySound(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, sFileName), 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
+    End Function
+
+    Private Sub StopDialTone()
+        If m_bPlayDialTone Then PlaySound(IntPtr.Zero, 0, 0)
+        m_bPlayDialTone = False
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnSuccessToConnect(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnSuccessToConnectEvent) Handles VaxSIPUserAgentOCX.OnSuccessToConnect
+        StopDialTone()
+        AddToStatusLog(LineName(e.lineNo) & ": connected")
+        Label20.Text = "30"
+        Label20.Visible = True
+        TimerTick.Start()
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnFailToConnect(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnFailToConnectEvent) Handles VaxSIPUserAgentOCX.OnFailToConnect
+        StopDialTone()
+        AddToStatusLog(LineName(e.lineNo) & ": call failed, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnDisconnectCall(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent) Handles VaxSIPUserAgentOCX.OnDisconnectCall
+        AddToStatusLog(LineName(e.lineNo) & ": the other party hung up")
+        StopCountdown()
+    End Sub
+
+    Private Sub BtnHangUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHangUp.Click
+        HangUpLine(ListLines.SelectedIndex)
+    End Sub
+
+    Private Sub HangUpLine(ByVal nLine As Integer)
+        If VaxSIPUserAgentOCX.Disconnect(nLine) Then
+            AddToStatusLog(LineName(nLine) & ": hung up")
+        Else
+            AddToStatusLog(LineName(nLine) & ": no call to hang up")
+        End If
+        StopDialTone()
+        StopCountdown()
+    End Sub
+
+    ''' <summary>
+    ''' Counts the call time down once a second; at 0 the connected calls are hung up.
+    ''' </summary>
+    Private Sub TimerTick_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerTick.Tick
+        Label20.Text = Val(Label20.Text) - 1
+        If Val(Label20.Text) > 0 Then Exit Sub
+        For nLine As Integer = 0 To m_nTotalLine - 1
+            If VaxSIPUserAgentOCX.IsLineConnected(nLine) Then HangUpLine(nLine)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Stops the countdown once no call is connected.
+    ''' </summary>
+    Private Sub StopCountdown()
+        For nLine As Integer = 0 To m_nTotalLine - 1
+            If VaxSIPUserAgentOCX.IsLineConnected(nLine) Then Exit Sub
+        Next
+        TimerTick.Stop()
+        Label20.Visible = False
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnIncomingCall(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnIncomingCallEvent) Handles VaxSIPUserAgentOCX.OnIncomingCall
+        ListIncomingCall.Items.Add(e.displayName)
+        ListIncomingCallIds.Items.Add(e.callId)
+        AddToStatusLog("Incoming call from " & e.displayName)
+        If CheckPlayRingTone.Checked Then PlayTone("ring.wav")
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnCancelCall(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnCancelCallEvent) Handles VaxSIPUserAgentOCX.OnCancelCall
+        Dim nCall As Integer = ListIncomingCallIds.Items.IndexOf(e.callId)
+        AddToStatusLog(ListIncomingCall.Items(nCall) & " hung up before the call was answered")
+        RemoveIncomingCall(nCall)
+    End Sub
+
+    ''' <summary>
+    ''' The selected incoming call, or the only one, else -1.
+    ''' </summary>
+    Private Function SelectedIncomingCall() As Integer
+        If ListIncomingCall.SelectedIndex = -1 AndAlso ListIncomingCall.Items.Count = 1 Then Return 0
+        If ListIncomingCall.SelectedIndex = -1 Then AddToStatusLog("Select an incoming call")
+        Return ListIncomingCall.SelectedIndex
+    End Function
+
+    Private Sub RemoveIncomingCall(ByVal nCall As Integer)
+        ListIncomingCall.Items.RemoveAt(nCall)
+        ListIncomingCallIds.Items.RemoveAt(nCall)
+        If ListIncomingCall.Items.Count = 0 Then PlaySound(IntPtr.Zero, 0, 0)
+    End Sub
+
+    Private Sub BtnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAccept.Click
+        Dim nCall As Integer = SelectedIncomingCall()
+        If nCall = -1 Then Exit Sub
+        Dim nLine As Integer = FreeLine()
+        If nLine = -1 Then Exit Sub
+        If VaxSIPUserAgentOCX.AcceptCall(nLine, ListIncomingCallIds.Items(nCall)) Then
+            ListLines.SelectedIndex = nLine
+            AddToStatusLog(LineName(nLine) & ": answered " & ListIncomingCall.Items(nCall))
+        Else
+            AddToStatusLog("Cannot answer " & ListIncomingCall.Items(nCall) & ", error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+        RemoveIncomingCall(nCall)
+    End Sub
+
+    Private Sub BtnReject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReject.Click
+        Dim nCall As Integer = SelectedIncomingCall()
+        If nCall = -1 Then Exit Sub
+        VaxSIPUserAgentOCX.RejectCall(ListIncomingCallIds.Items(nCall))
+        AddToStatusLog("Rejected the call from " & ListIncomingCall.Items(nCall))
+        RemoveIncomingCall(nCall)
     End Sub
 
     #End Region

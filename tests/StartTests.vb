@@ -3,7 +3,7 @@ Imports Project
 
 Public Class StartTests
 
-    Private ReadOnly m_sIniFile As String = Path.Combine(Application.StartupPath, "TestPhone.ini")
+    Private ReadOnly m_sIniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TestPhone.ini")
 
     <Fact>
     Sub LoadListsLinesAndDevices()
