@@ -346,6 +346,11 @@ Partial Public Class MainForm
         End If
         SizeLines()
         VaxSIPUserAgentOCX.OpenLines(m_nTotalLine)
+        VaxSIPUserAgentOCX.DeselectAllVoiceCodec()
+        Dim arrayCodec() As CheckBox = {CheckG711A, CheckG711U, CheckGSM610, CheckiLBC, CheckG729}
+        For nCodec As Integer = 0 To arrayCodec.Length - 1
+            If arrayCodec(nCodec).Checked Then VaxSIPUserAgentOCX.SelectVoiceCodec(nCodec)
+        Next
         CheckOtherSettings_CheckedChanged(sender, e)
         If CheckRegisterToProxy.Checked Then
             VaxSIPUserAgentOCX.RegisterToProxy(3600)
@@ -358,6 +363,7 @@ Partial Public Class MainForm
         BtnOnline.Text = "Online"
         BtnDial.Visible = True
         BtnHangUp.Visible = True
+        ProgressTimer.Start()
         AddToStatusLog("Online")
     End Sub
 
@@ -367,6 +373,8 @@ Partial Public Class MainForm
         BtnOnline.Text = "Offline"
         BtnDial.Visible = False
         BtnHangUp.Visible = False
+        ProgressTimer.Stop()
+        ProgressTimer_Tick(ProgressTimer, EventArgs.Empty)
         StopCountdown()
         ListIncomingCall.Items.Clear()
         ListIncomingCallIds.Items.Clear()
@@ -392,8 +400,12 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Frame5's settings, sent to the control when one changes and when going online.
     ''' </summary>
-    Private Sub CheckOtherSettings_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDisturb.CheckedChanged
+    Private Sub CheckOtherSettings_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForceInbandDTMF.CheckedChanged, CheckAGC.CheckedChanged, CheckDisturb.CheckedChanged, CheckMicBoost.CheckedChanged, CheckEchoCancel.CheckedChanged
+        VaxSIPUserAgentOCX.SetForceInbandDTMF(CheckForceInbandDTMF.Checked)
+        VaxSIPUserAgentOCX.SetAGC(CheckAGC.Checked)
         VaxSIPUserAgentOCX.SetDoNotDisturb(CheckDisturb.Checked)
+        VaxSIPUserAgentOCX.SetMicBoost(CheckMicBoost.Checked)
+        VaxSIPUserAgentOCX.SetEchoNoiseCancellation(CheckEchoCancel.Checked)
     End Sub
 
     Private Sub CheckForwardCall_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForwardCall.CheckedChanged, EditForwardCallPhoneNo.TextChanged
@@ -548,6 +560,202 @@ Partial Public Class MainForm
         VaxSIPUserAgentOCX.RejectCall(ListIncomingCallIds.Items(nCall))
         AddToStatusLog("Rejected the call from " & ListIncomingCall.Items(nCall))
         RemoveIncomingCall(nCall)
+    End Sub
+
+    #End Region
+
+    #Region "In a Call"
+
+    ''' <summary>
+    ''' The selected line when a call is connected on it, else -1, logged with what could not be done.
+    ''' </summary>
+    Private Function ConnectedLine(ByVal sAction As String) As Integer
+        Dim nLine As Integer = ListLines.SelectedIndex
+        If VaxSIPUserAgentOCX.IsLineConnected(nLine) Then Return nLine
+        AddToStatusLog(LineName(nLine) & ": no call to " & sAction)
+        Return -1
+    End Function
+
+    Private Sub BtnDialPad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDialPad0.Click, BtnDialPad1.Click, BtnDialPad2.Click, BtnDialPad3.Click, BtnDialPad4.Click, BtnDialPad5.Click, BtnDialPad6.Click, BtnDialPad7.Click, BtnDialPad8.Click, BtnDialPad9.Click, BtnDialPadStar.Click, BtnDialPadNo.Click
+        Dim nLine As Integer = ConnectedLine("send " & sender.Text & " to")
+        If nLine <> -1 Then VaxSIPUserAgentOCX.DigitDTMF(nLine, sender.Text)
+    End Sub
+
+    Private Sub BtnTransferCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTransferCall.Click
+        Dim nLine As Integer = ConnectedLine("transfer")
+        If nLine = -1 Then Exit Sub
+        VaxSIPUserAgentOCX.TransferCall(nLine, ToSIPUri(EditTransferPhoneNo.Text))
+        AddToStatusLog(LineName(nLine) & ": transferring to " & EditTransferPhoneNo.Text)
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnCallTransferAccepted(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnCallTransferAcceptedEvent) Handles VaxSIPUserAgentOCX.OnCallTransferAccepted
+        AddToStatusLog(LineName(e.lineNo) & ": transfer accepted")
+        StopCountdown()
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnFailToTransfer(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnFailToTransferEvent) Handles VaxSIPUserAgentOCX.OnFailToTransfer
+        AddToStatusLog(LineName(e.lineNo) & ": transfer failed, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+    End Sub
+
+    Private Sub BtnConsultTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConsultTransfer.Click
+        If ComboConsultLineA.SelectedIndex = ComboConsultLineB.SelectedIndex Then
+            AddToStatusLog("Choose two different lines to join")
+            Exit Sub
+        End If
+        If VaxSIPUserAgentOCX.JoinTwoLine(ComboConsultLineA.SelectedIndex, ComboConsultLineB.SelectedIndex) Then
+            AddToStatusLog(ComboConsultLineA.Text & " and " & ComboConsultLineB.Text & " joined")
+            StopCountdown()
+        Else
+            AddToStatusLog("Cannot join " & ComboConsultLineA.Text & " and " & ComboConsultLineB.Text & ", error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the selected line's flags. Their CheckedChanged finds each flag as stored, so
+    ''' nothing is sent again.
+    ''' </summary>
+    Private Sub ListLines_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListLines.SelectedIndexChanged
+        Dim nLine As Integer = ListLines.SelectedIndex
+        If nLine = -1 Then Exit Sub
+        CheckMuteLineMIC.Checked = m_arrayMuteLineMIC(nLine)
+        CheckMuteLineSPK.Checked = m_arrayMuteLineSPK(nLine)
+        CheckLeftSpkListen.Checked = m_arrayListenLeftSpk(nLine)
+        CheckRightSpkListen.Checked = m_arrayListenRightSpk(nLine)
+        CheckAllowListenConf.Checked = m_arrayAllowListenConf(nLine)
+        CheckAllowSpeakConf.Checked = m_arrayAllowSpeakConf(nLine)
+    End Sub
+
+    ''' <summary>
+    ''' Stores a changed flag for the selected line and tells the control.
+    ''' </summary>
+    Private Sub CheckLineFlag_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckMuteLineMIC.CheckedChanged, CheckMuteLineSPK.CheckedChanged, CheckLeftSpkListen.CheckedChanged, CheckRightSpkListen.CheckedChanged, CheckAllowListenConf.CheckedChanged, CheckAllowSpeakConf.CheckedChanged
+        Dim nLine As Integer = ListLines.SelectedIndex
+        If nLine = -1 Then Exit Sub
+        Dim bOn As Boolean = sender.Checked
+        If sender Is CheckMuteLineMIC AndAlso m_arrayMuteLineMIC(nLine) <> bOn Then
+            m_arrayMuteLineMIC(nLine) = bOn
+            VaxSIPUserAgentOCX.MuteLineMIC(nLine, bOn)
+        ElseIf sender Is CheckMuteLineSPK AndAlso m_arrayMuteLineSPK(nLine) <> bOn Then
+            m_arrayMuteLineSPK(nLine) = bOn
+            VaxSIPUserAgentOCX.MuteLineSPK(nLine, bOn)
+        ElseIf sender Is CheckLeftSpkListen AndAlso m_arrayListenLeftSpk(nLine) <> bOn Then
+            m_arrayListenLeftSpk(nLine) = bOn
+            VaxSIPUserAgentOCX.ListenOnLeftSpeaker(nLine, bOn)
+        ElseIf sender Is CheckRightSpkListen AndAlso m_arrayListenRightSpk(nLine) <> bOn Then
+            m_arrayListenRightSpk(nLine) = bOn
+            VaxSIPUserAgentOCX.ListenOnRightSpeaker(nLine, bOn)
+        ElseIf sender Is CheckAllowListenConf AndAlso m_arrayAllowListenConf(nLine) <> bOn Then
+            m_arrayAllowListenConf(nLine) = bOn
+            VaxSIPUserAgentOCX.AllowConfListen(nLine, bOn)
+        ElseIf sender Is CheckAllowSpeakConf AndAlso m_arrayAllowSpeakConf(nLine) <> bOn Then
+            m_arrayAllowSpeakConf(nLine) = bOn
+            VaxSIPUserAgentOCX.AllowConfSpeak(nLine, bOn)
+        End If
+    End Sub
+
+    Private Sub CheckStartConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckStartConf.CheckedChanged
+        If VaxSIPUserAgentOCX.EnableConference(CheckStartConf.Checked) Then
+            AddToStatusLog(If(CheckStartConf.Checked, "Conference started", "Conference ended"))
+        Else
+            AddToStatusLog("Cannot change the conference, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+    End Sub
+
+    #End Region
+
+    #Region "Sound"
+
+    ''' <summary>
+    ''' The sliders go from their Minimum to their Maximum; the control's volume from 0 to 255.
+    ''' </summary>
+    Private Sub SliderSpkVol_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SliderSpkVol.ValueChanged
+        VaxSIPUserAgentOCX.SetSpkVolume(SliderSpkVol.Value * 255 \ SliderSpkVol.Maximum)
+    End Sub
+
+    Private Sub SliderMicVol_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SliderMicVol.ValueChanged
+        VaxSIPUserAgentOCX.SetMicVolume(SliderMicVol.Value * 255 \ SliderMicVol.Maximum)
+    End Sub
+
+    Private Sub CheckSpkMute_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckSpkMute.CheckedChanged
+        VaxSIPUserAgentOCX.MuteSpk(CheckSpkMute.Checked)
+    End Sub
+
+    Private Sub CheckMuteMic_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckMuteMic.CheckedChanged
+        VaxSIPUserAgentOCX.MuteMic(CheckMuteMic.Checked)
+    End Sub
+
+    Private Sub ProgressTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressTimer.Tick
+        SpkProgBar.Value = VaxSIPUserAgentOCX.GetSpkSoundLevel()
+        MicProgBar.Value = VaxSIPUserAgentOCX.GetMicSoundLevel()
+    End Sub
+
+    Private Sub ComboAudioIn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboAudioIn.SelectedIndexChanged
+        VaxSIPUserAgentOCX.SetAudioInDevice(ComboAudioIn.SelectedIndex)
+    End Sub
+
+    Private Sub ComboAudioOut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboAudioOut.SelectedIndexChanged
+        VaxSIPUserAgentOCX.SetAudioOutDevice(ComboAudioOut.SelectedIndex)
+    End Sub
+
+    Private Sub CheckStartRecording_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckStartRecording.CheckedChanged
+        If CheckStartRecording.Checked Then
+            VaxSIPUserAgentOCX.StartRecording()
+            AddToStatusLog("Recording started")
+        Else
+            VaxSIPUserAgentOCX.StopRecording()
+            AddToStatusLog("Recording stopped")
+        End If
+    End Sub
+
+    Private Sub BtnResetRecordingBuffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnResetRecordingBuffer.Click
+        VaxSIPUserAgentOCX.ResetRecording()
+        AddToStatusLog("Recording emptied")
+    End Sub
+
+    Private Sub BtnSaveToWaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveToWaveFile.Click
+        If EditSaveFileName.Text = "" Then
+            AddToStatusLog("Enter the .wav file to save the recording to")
+        ElseIf VaxSIPUserAgentOCX.SaveRecordingToWaveFile(EditSaveFileName.Text) Then
+            AddToStatusLog("Recording saved to " & EditSaveFileName.Text)
+        Else
+            AddToStatusLog("Cannot save the recording to " & EditSaveFileName.Text & ", error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+    End Sub
+
+    Private Sub BtnSetPlayFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSetPlayFile.Click
+        If VaxSIPUserAgentOCX.SetPlayWaveFile(EditPlayFileName.Text) Then
+            AddToStatusLog("Wave file to play: " & EditPlayFileName.Text)
+        Else
+            AddToStatusLog("No such wave file: " & EditPlayFileName.Text)
+        End If
+    End Sub
+
+    Private Sub BtnStartPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStartPlay.Click
+        VaxSIPUserAgentOCX.PlayWaveStart()
+    End Sub
+
+    Private Sub BtnPlayPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPlayPause.Click
+        VaxSIPUserAgentOCX.PlayWavePause()
+    End Sub
+
+    Private Sub BtnPlayStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPlayStop.Click
+        VaxSIPUserAgentOCX.PlayWaveStop()
+    End Sub
+
+    Private Sub BtnPlayForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPlayForward.Click
+        VaxSIPUserAgentOCX.PlayWaveForward()
+    End Sub
+
+    Private Sub BtnPlayRewind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPlayRewind.Click
+        VaxSIPUserAgentOCX.PlayWaveRewind()
+    End Sub
+
+    Private Sub CheckPlayListen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckPlayListen.CheckedChanged
+        VaxSIPUserAgentOCX.PlayWaveListen(CheckPlayListen.Checked)
+    End Sub
+
+    Private Sub RadioVC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioVCNormal.CheckedChanged, RadioVCTeen.CheckedChanged, RadioVCGrandpa.CheckedChanged, RadioVCHouseHold.CheckedChanged, RadioVCHelium.CheckedChanged, RadioVCChipmunk.CheckedChanged
+        If sender.Checked Then VaxSIPUserAgentOCX.SetVoiceChanger(Array.IndexOf(New RadioButton() {RadioVCNormal, RadioVCTeen, RadioVCGrandpa, RadioVCHouseHold, RadioVCHelium, RadioVCChipmunk}, sender))
     End Sub
 
     #End Region

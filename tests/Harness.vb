@@ -47,6 +47,20 @@ Module Harness
         Return Runtime.InteropServices.Marshal.PtrToStringAnsi(PlayingSound())
     End Function
 
+    ' What the control stand-in prints while oAction runs.
+    Function Traced(ByVal oAction As Action) As String
+        Dim oOut As TextWriter = Console.Out
+        Using oWriter As New StringWriter()
+            Console.SetOut(oWriter)
+            Try
+                oAction()
+            Finally
+                Console.SetOut(oOut)
+            End Try
+            Return oWriter.ToString()
+        End Using
+    End Function
+
     Function LogText(ByVal oForm As MainForm) As String
         Return String.Join(vbLf, oForm.ListStatusLog.Items.Cast(Of Object)())
     End Function
