@@ -760,4 +760,62 @@ Partial Public Class MainForm
 
     #End Region
 
+    #Region "Chat"
+
+    Private Sub ComboMyChatStatus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboMyChatStatus.SelectedIndexChanged
+        VaxSIPUserAgentOCX.ChatSetMyStatus(ComboMyChatStatus.Text)
+    End Sub
+
+    Private Sub BtnAddChatContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddChatContact.Click
+        If VaxSIPUserAgentOCX.ChatAddContact(EditChatContact.Text) Then
+            ListChatContact.Items.Add(EditChatContact.Text)
+        Else
+            AddToStatusLog("Cannot add the chat contact " & EditChatContact.Text & ", error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+    End Sub
+
+    Private Sub BtnRemoveChatContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRemoveChatContact.Click
+        If VaxSIPUserAgentOCX.ChatRemoveContact(EditChatContact.Text) Then
+            ListChatContact.Items.RemoveAt(ChatContactIndex(EditChatContact.Text))
+        Else
+            AddToStatusLog(EditChatContact.Text & " is not a chat contact")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A contact is listed by user name, followed by the status once one is known.
+    ''' </summary>
+    Private Function ChatContactIndex(ByVal sUserName As String) As Integer
+        For nIndex As Integer = 0 To ListChatContact.Items.Count - 1
+            If ListChatContact.Items(nIndex).ToString().Split(" "c)(0) = sUserName Then Return nIndex
+        Next
+        Return -1
+    End Function
+
+    Private Sub BtnSendChatMsg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSendChatMsg.Click
+        If EditSendChatUserName.Text = "" OrElse EditSendChatMsg.Text = "" Then
+            AddToStatusLog("Enter the user name and the message to send")
+        ElseIf VaxSIPUserAgentOCX.ChatSendMessage(EditSendChatUserName.Text, EditSendChatMsg.Text) Then
+            ListChatMsg.Items.Add("Me to " & EditSendChatUserName.Text & ": " & EditSendChatMsg.Text)
+            EditSendChatMsg.Text = ""
+        Else
+            AddToStatusLog("Cannot send the message, error " & VaxSIPUserAgentOCX.GetVaxObjectError())
+        End If
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnChatRecvMsg(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEvent) Handles VaxSIPUserAgentOCX.OnChatRecvMsg
+        ListChatMsg.Items.Add(e.userName & ": " & e.message)
+        LabelChatTyping.Text = ""
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnChatRecvTyping(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEvent) Handles VaxSIPUserAgentOCX.OnChatRecvTyping
+        LabelChatTyping.Text = e.userName & " is typing"
+    End Sub
+
+    Private Sub VaxSIPUserAgentOCX_OnChatContactStatus(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnChatContactStatusEvent) Handles VaxSIPUserAgentOCX.OnChatContactStatus
+        ListChatContact.Items(ChatContactIndex(e.userName)) = e.userName & " (" & e.status & ")"
+    End Sub
+
+    #End Region
+
 End Class

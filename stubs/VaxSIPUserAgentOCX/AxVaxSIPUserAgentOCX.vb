@@ -21,6 +21,7 @@ Namespace AxVAXSIPUSERAGENTOCXLib
         Public Const ERROR_LINE_BUSY As Integer = 4
         Public Const ERROR_NO_CALL As Integer = 5
         Public Const ERROR_FILE As Integer = 6
+        Public Const ERROR_CONTACT As Integer = 7
 
         Private Enum LineState
             Closed
@@ -47,6 +48,7 @@ Namespace AxVAXSIPUSERAGENTOCXLib
         Private m_dtRecordingSince As Date?
         Private m_sPlayFile As String
         Private m_nPlayPosition As Integer
+        Private ReadOnly m_oChatContacts As New HashSet(Of String)
 
         Public Event OnTryingToRegister As EventHandler
         Public Event OnSuccessToRegister As EventHandler
@@ -58,6 +60,9 @@ Namespace AxVAXSIPUSERAGENTOCXLib
         Public Event OnCancelCall As _DVaxSIPUserAgentOCXEvents_OnCancelCallEventHandler
         Public Event OnCallTransferAccepted As _DVaxSIPUserAgentOCXEvents_OnCallTransferAcceptedEventHandler
         Public Event OnFailToTransfer As _DVaxSIPUserAgentOCXEvents_OnFailToTransferEventHandler
+        Public Event OnChatRecvMsg As _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEventHandler
+        Public Event OnChatRecvTyping As _DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEventHandler
+        Public Event OnChatContactStatus As _DVaxSIPUserAgentOCXEvents_OnChatContactStatusEventHandler
 
         ' The designer hands in the saved state of the ActiveX control; the stand-in has none.
         Public Property OcxState As AxHost.State
@@ -454,6 +459,42 @@ Namespace AxVAXSIPUSERAGENTOCXLib
             Return True
         End Function
 
+        Public Function ChatSetMyStatus(ByVal Status As String) As Boolean
+            Return Store("ChatSetMyStatus", Status)
+        End Function
+
+        Public Function ChatAddContact(ByVal UserName As String) As Boolean
+            Print("ChatAddContact", UserName)
+            Return (UserName <> "" AndAlso m_oChatContacts.Add(UserName)) OrElse Fail(ERROR_CONTACT)
+        End Function
+
+        Public Function ChatRemoveContact(ByVal UserName As String) As Boolean
+            Print("ChatRemoveContact", UserName)
+            Return m_oChatContacts.Remove(UserName) OrElse Fail(ERROR_CONTACT)
+        End Function
+
+        Public Function ChatSendMessage(ByVal UserName As String, ByVal Message As String) As Boolean
+            Print("ChatSendMessage", UserName, Message)
+            Return IsInitialized OrElse Fail(ERROR_NOT_INITIALIZED)
+        End Function
+
+        Friend Sub ReceiveChat(ByVal sUserName As String, ByVal sMessage As String)
+            RaiseEvent OnChatRecvMsg(Me, New _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEvent(sUserName, sMessage))
+        End Sub
+
+        Friend Sub ReceiveTyping(ByVal sUserName As String)
+            RaiseEvent OnChatRecvTyping(Me, New _DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEvent(sUserName))
+        End Sub
+
+        ' Only the status of a contact reaches this phone.
+        Friend Sub ReceiveStatus(ByVal sUserName As String, ByVal sStatus As String)
+            If m_oChatContacts.Contains(sUserName) Then
+                RaiseEvent OnChatContactStatus(Me, New _DVaxSIPUserAgentOCXEvents_OnChatContactStatusEvent(sUserName, sStatus))
+            Else
+                Console.WriteLine("VaxSIPUserAgentOCX: {0} is not a chat contact", sUserName)
+            End If
+        End Sub
+
         Private Function Store(ByVal sName As String, ByVal oValue As Object) As Boolean
             Print(sName, oValue)
             m_oSettings(sName) = oValue
@@ -599,6 +640,40 @@ Namespace AxVAXSIPUSERAGENTOCXLib
 
         Public Sub New(ByVal lineNo As Integer)
             Me.lineNo = lineNo
+        End Sub
+    End Class
+
+    Public Delegate Sub _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEventHandler(ByVal sender As Object, ByVal e As _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEvent)
+
+    Public Class _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgEvent
+        Public userName As String
+        Public message As String
+
+        Public Sub New(ByVal userName As String, ByVal message As String)
+            Me.userName = userName
+            Me.message = message
+        End Sub
+    End Class
+
+    Public Delegate Sub _DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEventHandler(ByVal sender As Object, ByVal e As _DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEvent)
+
+    Public Class _DVaxSIPUserAgentOCXEvents_OnChatRecvTypingEvent
+        Public userName As String
+
+        Public Sub New(ByVal userName As String)
+            Me.userName = userName
+        End Sub
+    End Class
+
+    Public Delegate Sub _DVaxSIPUserAgentOCXEvents_OnChatContactStatusEventHandler(ByVal sender As Object, ByVal e As _DVaxSIPUserAgentOCXEvents_OnChatContactStatusEvent)
+
+    Public Class _DVaxSIPUserAgentOCXEvents_OnChatContactStatusEvent
+        Public userName As String
+        Public status As String
+
+        Public Sub New(ByVal userName As String, ByVal status As String)
+            Me.userName = userName
+            Me.status = status
         End Sub
     End Class
 

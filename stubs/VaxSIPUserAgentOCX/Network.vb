@@ -4,6 +4,9 @@
 '   call FROM        a call from FROM rings here (the control prints its call id)
 '   cancel CALLID    the caller hangs up a call that is still ringing
 '   hangup LINENO    the other party hangs up the call on line LINENO (0 is Line-1)
+'   chat FROM TEXT   FROM sends the chat message TEXT
+'   typing FROM      FROM is typing a chat message
+'   status FROM TEXT a chat contact's status is now TEXT
 Imports AxVAXSIPUSERAGENTOCXLib
 
 Namespace VAXSIPUSERAGENTOCXLib
@@ -45,6 +48,12 @@ Namespace VAXSIPUSERAGENTOCXLib
                         oControl.ReceiveCancel(arrayWord(1))
                     Case "hangup"
                         oControl.ReceiveHangUp(CInt(arrayWord(1)))
+                    Case "chat"
+                        oControl.ReceiveChat(arrayWord(1), arrayWord(2))
+                    Case "typing"
+                        oControl.ReceiveTyping(arrayWord(1))
+                    Case "status"
+                        oControl.ReceiveStatus(arrayWord(1), arrayWord(2))
                     Case Else
                         Console.WriteLine("far side: unknown event: {0}", sLine)
                 End Select
