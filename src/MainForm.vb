@@ -818,4 +818,67 @@ Partial Public Class MainForm
 
     #End Region
 
+    #Region "Checklist"
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        TabControl1.SelectedTab = TabPage2
+        AddToStatusLog("The system requirements are on the Help tab")
+    End Sub
+
+    Private Sub SpeedTestCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedTestCmd.Click
+        StartProgram("https://www.speedtest.net/", "")
+    End Sub
+
+    ''' <summary>
+    ''' Pings the SIP proxy four times, a second at most each.
+    ''' </summary>
+    Private Sub PingCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PingCmd.Click
+        Using oPing As New Net.NetworkInformation.Ping()
+            For nPing As Integer = 1 To 4
+                Try
+                    Dim oReply As Net.NetworkInformation.PingReply = oPing.Send(EditAccountSIPProxy.Text, 1000)
+                    If oReply.Status = Net.NetworkInformation.IPStatus.Success Then
+                        AddToStatusLog("Reply from " & EditAccountSIPProxy.Text & " (" & oReply.Address.ToString() & "): time=" & oReply.RoundtripTime & "ms")
+                    Else
+                        AddToStatusLog("Ping " & EditAccountSIPProxy.Text & ": " & oReply.Status.ToString())
+                    End If
+                Catch ex As Exception When TypeOf ex Is Net.NetworkInformation.PingException OrElse TypeOf ex Is Net.Sockets.SocketException
+                    AddToStatusLog("Ping " & EditAccountSIPProxy.Text & " failed: " & ex.GetBaseException().Message)
+                End Try
+            Next
+        End Using
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        StartProgram("UserAccountControlSettings.exe", "")
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        StartProgram("control", "firewall.cpl")
+    End Sub
+
+    Private Sub audioDevices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles audioDevices.Click
+        StartProgram("control", "mmsys.cpl")
+    End Sub
+
+    Private Sub controlCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles controlCmd.Click
+        StartProgram("control", "")
+    End Sub
+
+    Private Sub StartProgram(ByVal sFileName As String, ByVal sArguments As String)
+        Dim sWhat As String = (sFileName & " " & sArguments).Trim()
+        Try
+            Process.Start(sFileName, sArguments)
+            AddToStatusLog("Opened " & sWhat)
+        Catch ex As System.ComponentModel.Win32Exception
+            AddToStatusLog("Cannot open " & sWhat & ": " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub getipPush_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getipPush.Click
+        AddToStatusLog("Your IP address: " & VaxSIPUserAgentOCX.GetMyIP())
+    End Sub
+
+    #End Region
+
 End Class
