@@ -33,16 +33,12 @@ Public Class StartTests
 
     <Fact>
     Sub ClearEmptiesTheLog()
-        Try
-            Using oForm As MainForm = OpenForm()
-                oForm.Button1.PerformClick()
-                Assert.NotEmpty(oForm.ListStatusLog.Items)
-                oForm.BtnClearLog.PerformClick()
-                Assert.Empty(oForm.ListStatusLog.Items)
-            End Using
-        Finally
-            File.Delete(m_sIniFile)
-        End Try
+        Using oForm As MainForm = OpenForm()
+            oForm.BtnOnline.PerformClick()
+            Assert.NotEmpty(oForm.ListStatusLog.Items)
+            oForm.BtnClearLog.PerformClick()
+            Assert.Empty(oForm.ListStatusLog.Items)
+        End Using
     End Sub
 
     <Fact>

@@ -15,13 +15,13 @@ Namespace AxVAXSIPUSERAGENTOCXLib
         Implements System.ComponentModel.ISupportInitialize
 
         ' The codes that GetVaxObjectError returns.
-        Public Const ERROR_NOT_INITIALIZED As Integer = 1
-        Public Const ERROR_PORT_IN_USE As Integer = 2
-        Public Const ERROR_HOST_NOT_FOUND As Integer = 3
-        Public Const ERROR_LINE_BUSY As Integer = 4
-        Public Const ERROR_NO_CALL As Integer = 5
-        Public Const ERROR_FILE As Integer = 6
-        Public Const ERROR_CONTACT As Integer = 7
+        Private Const ERROR_NOT_INITIALIZED As Integer = 1
+        Private Const ERROR_PORT_IN_USE As Integer = 2
+        Private Const ERROR_HOST_NOT_FOUND As Integer = 3
+        Private Const ERROR_LINE_BUSY As Integer = 4
+        Private Const ERROR_NO_CALL As Integer = 5
+        Private Const ERROR_FILE As Integer = 6
+        Private Const ERROR_CONTACT As Integer = 7
 
         Private Enum LineState
             Closed
