@@ -473,6 +473,7 @@ Partial Public Class MainForm
 
     Private Sub VaxSIPUserAgentOCX_OnDisconnectCall(ByVal sender As Object, ByVal e As AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent) Handles VaxSIPUserAgentOCX.OnDisconnectCall
         AddToStatusLog(LineName(e.lineNo) & ": the other party hung up")
+        StopDialTone()
         StopCountdown()
     End Sub
 
@@ -787,7 +788,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Function ChatContactIndex(ByVal sUserName As String) As Integer
         For nIndex As Integer = 0 To ListChatContact.Items.Count - 1
-            If ListChatContact.Items(nIndex).ToString().Split(" "c)(0) = sUserName Then Return nIndex
+            If (ListChatContact.Items(nIndex).ToString() & " (").StartsWith(sUserName & " (", StringComparison.Ordinal) Then Return nIndex
         Next
         Return -1
     End Function
@@ -842,7 +843,7 @@ Partial Public Class MainForm
                     Else
                         AddToStatusLog("Ping " & EditAccountSIPProxy.Text & ": " & oReply.Status.ToString())
                     End If
-                Catch ex As Exception When TypeOf ex Is Net.NetworkInformation.PingException OrElse TypeOf ex Is Net.Sockets.SocketException
+                Catch ex As Exception When TypeOf ex Is Net.NetworkInformation.PingException OrElse TypeOf ex Is Net.Sockets.SocketException OrElse TypeOf ex Is ArgumentException
                     AddToStatusLog("Ping " & EditAccountSIPProxy.Text & " failed: " & ex.GetBaseException().Message)
                 End Try
             Next

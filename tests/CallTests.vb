@@ -88,7 +88,7 @@ Public Class CallTests
     End Sub
 
     <Fact>
-    Sub DialToUnknownHostFailsAndStopsDialTone()
+    Sub DialToneStopsWhenTheCallFailsOrIsHungUpWhileDialling()
         Using oForm As MainForm = OpenOnline()
             oForm.EditAccountDomain.Text = "no-such-host.invalid"
             oForm.EditPhoneNo.Text = "5551234567"
@@ -97,6 +97,10 @@ Public Class CallTests
             Assert.Contains("Line-1: call failed, error 3", LogText(oForm))
             Assert.Equal("", Playing())
             Assert.False(oForm.VaxSIPUserAgentOCX.IsLineBusy(0))
+            oForm.BtnDial.PerformClick()
+            Assert.EndsWith("dialtone.wav", Playing())
+            Network.Receive(oForm.VaxSIPUserAgentOCX, "hangup 0")
+            Assert.Equal("", Playing())
         End Using
     End Sub
 

@@ -45,14 +45,20 @@ Public Class ChatTests
     End Sub
 
     <Fact>
-    Sub RemovingAContactThatIsNotListedIsLogged()
+    Sub RemoveTakesTheContactOfThatNameOrIsLogged()
         Using oForm As MainForm = OpenForm()
-            oForm.EditChatContact.Text = "alice"
-            oForm.BtnAddChatContact.PerformClick()
+            For Each sUserName As String In {"alice smith", "alice"}
+                oForm.EditChatContact.Text = sUserName
+                oForm.BtnAddChatContact.PerformClick()
+            Next
+            oForm.BtnRemoveChatContact.PerformClick()
+            Assert.Equal({"alice smith"}, oForm.ListChatContact.Items.Cast(Of String)())
             oForm.EditChatContact.Text = "carol"
             oForm.BtnRemoveChatContact.PerformClick()
             Assert.Contains("carol is not a chat contact", LogText(oForm))
-            Assert.Equal({"alice"}, oForm.ListChatContact.Items.Cast(Of String)())
+            oForm.EditChatContact.Text = "alice smith"
+            oForm.BtnRemoveChatContact.PerformClick()
+            Assert.Empty(oForm.ListChatContact.Items)
         End Using
     End Sub
 
