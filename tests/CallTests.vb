@@ -1,4 +1,4 @@
-' J3 to J6: going online and offline, dialling, hanging up and incoming calls.
+' Going online and offline, dialling, hanging up and incoming calls.
 Imports Project
 Imports VAXSIPUSERAGENTOCXLib
 

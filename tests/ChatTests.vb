@@ -1,4 +1,4 @@
-' J18: chat contacts, my status and messages.
+' Chat contacts, my status and messages.
 Imports Project
 Imports VAXSIPUSERAGENTOCXLib
 

@@ -1,4 +1,4 @@
-' J20: the checklist buttons.
+' The checklist buttons.
 Imports Project
 
 Public Class ChecklistTests

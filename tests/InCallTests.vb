@@ -1,4 +1,4 @@
-' J8 to J17: the dial pad, transfers, the lines' sound flags, the conference, volume, devices,
+' The dial pad, transfers, the lines' sound flags, the conference, volume, devices,
 ' recording, playing a wave file and the voice changer.
 Imports Project
 

@@ -1,4 +1,4 @@
-' J1, J2, J7 and J19: the start, the Help tab, the Clear button and the INI file.
+' The start, the Help tab, the Clear button and the INI file.
 Imports Project
 
 Public Class StartTests
